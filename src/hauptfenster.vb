@@ -154,10 +154,11 @@ End Function
             fs = System.IO.File.OpenWrite(recquest.MetroTextBox1.Text + ".mp3")
         End If
         ' A zero buffer marks the end of the download, so the file is flushed and closed instead
-        ' of written.
+        ' of written, and fs is cleared so that the next recording opens its own file.
         If buffer = IntPtr.Zero Then
             fs.Flush()
             fs.Close()
+            fs = Nothing
         Else
             ' The copy buffer is reused across calls and only reallocated when too small. New
             ' Byte(length) holds length+1 elements, so a 4096-byte block gives a 4097-byte array.
@@ -272,7 +273,7 @@ End Function
         playbtn.Visible = False
         stopbtn.Visible = True
         Bass.BASS_ChannelSetAttribute(stream, BASSAttribute.BASS_ATTRIB_VOL, MetroTrackbar1.Value / 100)
-        sender_waehlen.Text = ComboBox1.Text
+        sender_waehlen.Text = ComboBox2.Text
         PictureBox3.Visible = True
     End Sub
 
