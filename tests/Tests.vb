@@ -76,11 +76,9 @@ Module Tests
         Dim w = Player()
         PlayClub()
         Dim loud = Settled()
-        w.MetroTrackbar1.Value = 10
-        Raise(w.MetroTrackbar1, "Scroll")
+        Slide(w.MetroTrackbar1, 10)
         Dim quiet = Settled()
-        w.MetroTrackbar1.Value = 50
-        Raise(w.MetroTrackbar1, "Scroll")
+        Slide(w.MetroTrackbar1, 50)
         Check(quiet > 0 AndAlso quiet < loud, "leiser: " & quiet & " statt unter " & loud)
     End Sub
 
@@ -104,15 +102,15 @@ Module Tests
         Dim nearest = Enumerable.Range(0, 10).OrderBy(Function(i) Math.Abs(Math.Log(centres(i) / Radio.Pitch("Club")))).First()
         Dim band = CType(window.Controls("Band" & nearest), TrackBar)
         Dim flat = Settled()
-        MoveBand(band, -15)
+        Slide(band, -15)
         Check(Settled() < flat, "Band senkt die Linie nicht")
-        MoveBand(band, 0)
+        Slide(band, 0)
         Check(Settled() >= flat - 1, "ein zweiter Satz Bänder auf demselben Stream")
         Raise(w.stopbtn, "Click")
         PlayClub()
-        MoveBand(band, -15)
+        Slide(band, -15)
         Check(Settled() < flat, "neuer Stream ohne Equalizer")
-        MoveBand(band, 0)
+        Slide(band, 0)
         window.Close()
     End Sub
 
@@ -182,9 +180,9 @@ Module Tests
         WaitFor(Function() Tallest() > 0, "kein Spektrum für Club")
     End Sub
 
-    Private Sub MoveBand(band As TrackBar, value As Integer)
-        band.Value = value
-        Raise(band, "Scroll")
+    Private Sub Slide(slider As TrackBar, value As Integer)
+        slider.Value = value
+        Raise(slider, "Scroll")
     End Sub
 
     Private Sub Test(name As String, job As Action)

@@ -2,7 +2,6 @@
 ' sound device here. A stream is opened over HTTP (through the proxy in http_proxy when it is set)
 ' and read in the background: every block goes to the DOWNLOADPROC, and the samples of a 16-bit PCM
 ' WAV stream, the only format this stand-in decodes, are kept for Misc.Visuals.
-Imports System.IO
 Imports System.Net
 Imports System.Runtime.InteropServices
 Imports System.Text
@@ -12,13 +11,11 @@ Imports NAudio.Dsp
 Namespace Un4seen.Bass
 
     Public Enum BASSInit
-        BASS_DEVICE_DEFAULT = 0
         BASS_DEVICE_CPSPEAKERS = &H400
     End Enum
 
     <Flags>
     Public Enum BASSFlag
-        BASS_DEFAULT = 0
         BASS_STREAM_AUTOFREE = &H40000
     End Enum
 

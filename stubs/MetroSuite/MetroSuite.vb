@@ -4,7 +4,6 @@
 
 Namespace Design
     Public Enum Style
-        Light
         Dark
         DefaultTheme
     End Enum
