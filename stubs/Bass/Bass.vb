@@ -115,11 +115,11 @@ Namespace Un4seen.Bass
         End Function
 
         Public Shared Function BASS_FXSetParameters(handle As Integer, par As Object) As Boolean
-            Return CopyBand(par, FindEffect(handle))
+            Return CopyBand(par, Lookup(effects, handle))
         End Function
 
         Public Shared Function BASS_FXGetParameters(handle As Integer, par As Object) As Boolean
-            Return CopyBand(FindEffect(handle), par)
+            Return CopyBand(Lookup(effects, handle), par)
         End Function
 
         Private Shared Function CopyBand(source As BASS_DX8_PARAMEQ, target As BASS_DX8_PARAMEQ) As Boolean
@@ -128,10 +128,6 @@ Namespace Un4seen.Bass
             target.fBandwidth = source.fBandwidth
             target.fGain = source.fGain
             Return True
-        End Function
-
-        Private Shared Function FindEffect(handle As Integer) As BASS_DX8_PARAMEQ
-            Return Lookup(effects, handle)
         End Function
 
         Friend Shared Function Find(handle As Integer) As Channel
@@ -282,7 +278,7 @@ Namespace Un4seen.Bass
         ''' Magnitudes (1 = full scale) of the latest samples as the device would play them: with the
         ''' volume and the equalizer bands applied. Nothing while the channel does not play.
         ''' </summary>
-        Public Function Spectrum(size As Integer, m As Integer) As Single()
+        Public Function Spectrum(size As Integer) As Single()
             If Not Playing Then Return Nothing
             Dim frame(samples.Length - 1) As Single
             SyncLock samples
@@ -304,7 +300,7 @@ Namespace Un4seen.Bass
             For i = 0 To size - 1
                 bins(i).X = CSng(frame(frame.Length - size + i) * FastFourierTransform.HannWindow(i, size))
             Next
-            FastFourierTransform.FFT(True, m, bins)
+            FastFourierTransform.FFT(True, CInt(Math.Log(size, 2)), bins)
             Dim magnitudes(size \ 2 - 1) As Single
             For i = 0 To magnitudes.Length - 1
                 magnitudes(i) = CSng(4 * Math.Sqrt(bins(i).X * bins(i).X + bins(i).Y * bins(i).Y))
@@ -325,7 +321,7 @@ Namespace Un4seen.Bass.Misc
             Using g = Graphics.FromImage(image)
                 g.Clear(background)
                 Dim c = Bass.Find(channel)
-                Dim magnitudes = If(c Is Nothing, Nothing, c.Spectrum(2048, 11))
+                Dim magnitudes = If(c Is Nothing, Nothing, c.Spectrum(2048))
                 If magnitudes Is Nothing Then Return image
                 Dim count = width \ (linewidth + distance)
                 For i = 0 To count - 1
