@@ -18,6 +18,8 @@ Module Tests
         Test("Beenden speichert My.Settings", Sub()
                                                   Dim config = Directory.GetFiles(Environment.GetEnvironmentVariable("HOME"), "user.config", SearchOption.AllDirectories)
                                                   Check(config.Length = 1 AndAlso File.ReadAllText(config(0)).Contains("mitschnitt2"), "Einstellungen beim Beenden nicht gespeichert")
+                                                  MySettings.Default.Reload()
+                                                  Check(MySettings.Default.recname = "mitschnitt2" AndAlso MySettings.Default.volume = "50", "nie gesetzte Einstellung verloren: """ & MySettings.Default.volume & """")
                                               End Sub)
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
