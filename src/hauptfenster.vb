@@ -46,6 +46,7 @@ End Function
         If System.Environment.OSVersion.Version.Major < 6 Then
             MsgBox("Dieses Programm ist nicht mit Windows XP oder älter kompatibel")
             Application.Exit()
+            Exit Sub
         End If
 
 
@@ -74,7 +75,7 @@ End Function
         Try
             ' File.Copy does not overwrite, so this throws when the file already exists or the
             ' folder is not writable. Any such failure is ignored.
-            Copy(CurDir() + "\bass.dll", "C:\Windows\System32\bass.dll")
+            Copy(Application.StartupPath + "\bass.dll", "C:\Windows\System32\bass.dll")
         Catch
         End Try
         ' -1 selects the default output device at 44100 Hz.
@@ -145,13 +146,14 @@ End Function
     End Sub
 
     ''' <summary>
-    ''' Download callback for the recording stream. It opens the target file on the first call,
-    ''' named from the recquest text box plus ".mp3", and appends each block of raw stream data to
-    ''' it.
+    ''' Download callback for the recording stream, on the audio library's own thread. It opens the
+    ''' target file on the first call, named from the recname setting that recquest keeps plus ".mp3",
+    ''' closes recquest on the form's thread, and appends each block of raw stream data to it.
     ''' </summary>
     Private Sub MyDownload(ByVal buffer As IntPtr, ByVal length As Integer, ByVal user As IntPtr)
         If fs Is Nothing Then
-            fs = System.IO.File.OpenWrite(recquest.MetroTextBox1.Text + ".mp3")
+            fs = System.IO.File.OpenWrite(My.Settings.recname + ".mp3")
+            BeginInvoke(New MethodInvoker(Sub() recquest.Close()))
         End If
         ' A zero buffer marks the end of the download, so the file is flushed and closed instead
         ' of written, and fs is cleared so that the next recording opens its own file.
@@ -167,7 +169,6 @@ End Function
             End If
             Marshal.Copy(buffer, data, 0, length)
             fs.Write(data, 0, length)
-            recquest.Close()
         End If
 
     End Sub
@@ -350,6 +351,9 @@ End Function
     End Sub
 
     Private Sub PlayToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PlayToolStripMenuItem.Click
+        ' The tray choice is copied to the main combo box so both show the same channel. Its
+        ' selection handler resets the buttons, so this comes before they are switched.
+        ComboBox2.Text = ToolStripComboBox1.Text
         playbtn.Visible = False
         stopbtn.Visible = True
 
@@ -359,8 +363,6 @@ End Function
         Bass.BASS_ChannelPlay(stream, False)
 
         timer_visualeq.Start()
-        ' The tray choice is copied to the main combo box so both show the same channel.
-        ComboBox2.Text = ToolStripComboBox1.Text
 
         Bass.BASS_ChannelSetAttribute(stream, BASSAttribute.BASS_ATTRIB_VOL, MetroTrackbar1.Value / 100)
     End Sub
@@ -435,7 +437,7 @@ End Function
     Private Sub PictureBox1_Click_4(sender As System.Object, e As System.EventArgs) Handles button3.Click
         stream = Bass.BASS_Stop()
         stream = Bass.BASS_Start()
-        sender_waehlen.Text = "Es läuft:  " + ComboBox2.Text
+        sender_waehlen.Text = "Bitte Sender wählen"
 
         playbtn.Visible = True
 

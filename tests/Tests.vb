@@ -86,9 +86,10 @@ Module Tests
 
     Private Sub Tray()
         Dim w = Player()
+        w.ComboBox2.Text = "Main"
         w.ToolStripComboBox1.Text = "Club"
         w.PlayToolStripMenuItem.PerformClick()
-        Check(w.ComboBox2.Text = "Club", "Tray-Sender nicht übernommen")
+        Check(w.ComboBox2.Text = "Club" AndAlso w.stopbtn.Visible AndAlso Not w.playbtn.Visible, "Tray-Sender nicht übernommen, oder Play statt Stop")
         WaitFor(Function() Tallest() > 0, "kein Spektrum")
         w.StopToolStripMenuItem.PerformClick()
         Check(w.playbtn.Visible, "Play nicht wieder da")

@@ -83,7 +83,7 @@ Namespace Un4seen.Bass
                 c = New Channel(lastHandle, flags.HasFlag(BASSFlag.BASS_STREAM_AUTOFREE))
                 channels(c.Handle) = c
             End SyncLock
-            c.Start(request, response, proc, user, SynchronizationContext.Current)
+            c.Start(request, response, proc, user)
             Return c.Handle
         End Function
 
@@ -166,19 +166,17 @@ Namespace Un4seen.Bass
         Private response As WebResponse
         Private proc As DOWNLOADPROC
         Private user As IntPtr
-        Private context As SynchronizationContext
 
         Public Sub New(handle As Integer, autoFree As Boolean)
             Me.Handle = handle
             Me.autoFree = autoFree
         End Sub
 
-        Public Sub Start(request As HttpWebRequest, response As WebResponse, proc As DOWNLOADPROC, user As IntPtr, context As SynchronizationContext)
+        Public Sub Start(request As HttpWebRequest, response As WebResponse, proc As DOWNLOADPROC, user As IntPtr)
             Me.request = request
             Me.response = response
             Me.proc = proc
             Me.user = user
-            Me.context = context
             Dim reader As New Thread(AddressOf Download) With {.IsBackground = True}
             reader.Start()
         End Sub
@@ -212,23 +210,19 @@ Namespace Un4seen.Bass
             If autoFree Then Bass.Free(Me)
         End Sub
 
-        ''' <summary>Hands a block, or Nothing for the end, to the DOWNLOADPROC on the creating thread.</summary>
+        ''' <summary>Hands a block, or Nothing for the end, to the DOWNLOADPROC on this download thread.</summary>
         Private Sub Deliver(data As Byte())
             If proc Is Nothing Then Return
-            Dim callback As SendOrPostCallback =
-                Sub(state)
-                    If data Is Nothing Then
-                        proc(IntPtr.Zero, 0, user)
-                        Return
-                    End If
-                    Dim pinned = GCHandle.Alloc(data, GCHandleType.Pinned)
-                    Try
-                        proc(pinned.AddrOfPinnedObject(), data.Length, user)
-                    Finally
-                        pinned.Free()
-                    End Try
-                End Sub
-            If context Is Nothing Then callback(Nothing) Else context.Post(callback, Nothing)
+            If data Is Nothing Then
+                proc(IntPtr.Zero, 0, user)
+                Return
+            End If
+            Dim pinned = GCHandle.Alloc(data, GCHandleType.Pinned)
+            Try
+                proc(pinned.AddrOfPinnedObject(), data.Length, user)
+            Finally
+                pinned.Free()
+            End Try
         End Sub
 
         ''' <summary>Reads the RIFF header up to the data chunk, then 16-bit samples (channels mixed).</summary>
