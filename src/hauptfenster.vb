@@ -24,7 +24,7 @@ Public Class hauptfenster
 	''' </summary>
 	<StructLayout(LayoutKind.Sequential)> _
 Public Structure MARGINS
-    Public LeftWidth, RightWidth, TopHeight, Buttomheight As Int32
+    Public LeftWidth, RightWidth, TopHeight, BottomHeight As Int32
 End Structure
 ''' <summary>
 ''' dwmapi.dll exists only from Windows 6.0 on, which is also the minimum the version check in Load
@@ -41,7 +41,7 @@ End Function
 
     Dim image As Bitmap
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub hauptfenster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Major version 6 is the first accepted one; anything lower gets the message.
         If System.Environment.OSVersion.Version.Major < 6 Then
             MsgBox("Dieses Programm ist nicht mit Windows XP oder älter kompatibel")
@@ -268,7 +268,7 @@ End Function
         ' being delivered.
         myDownloadProc = New DOWNLOADPROC(AddressOf MyDownload)
         Dim url As String = "http://" + ComboBox2.Text + "-high.rautemusik.fm"
-        stream = Bass.BASS_StreamCreateURL(url, 0, BASSFlag.BASS_STREAM_AUTOFREE, myDownloadProc, 0)
+        stream = Bass.BASS_StreamCreateURL(url, 0, BASSFlag.BASS_STREAM_AUTOFREE, myDownloadProc, IntPtr.Zero)
         ' True restarts the channel from the beginning instead of resuming it.
         Bass.BASS_ChannelPlay(stream, True)
         playbtn.Visible = False
@@ -311,7 +311,7 @@ End Function
     ''' The clear timer is enabled in the designer and forces a collection every 2000 ms from
     ''' start-up.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles clear.Tick
+    Private Sub clear_Tick(sender As System.Object, e As System.EventArgs) Handles clear.Tick
         GC.Collect()
     End Sub
 
