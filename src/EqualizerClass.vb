@@ -1,6 +1,6 @@
 Imports Un4seen.Bass
 ''' <summary>
-''' Wraps the ten-band equalizer on hauptfenster.stream. EQ_Int must run on a stream before EQ_Load,
+''' Wraps the ten-band equalizer on hauptfenster.stream. EQ_Init must run on a stream before EQ_Load,
 ''' because EQ_Load reads back the effect handles it stores.
 ''' </summary>
 Public Class EqualizerClass
@@ -11,11 +11,11 @@ Public Class EqualizerClass
     ''' </summary>
     Public Band(19) As Integer
 
-    Sub EQ_Int()
+    Sub EQ_Init()
 
 
 
-        ' Each call adds a new effect to the stream, so running EQ_Int twice on one stream stacks
+        ' Each call adds a new effect to the stream, so running EQ_Init twice on one stream stacks
         ' a second set of ten bands.
         fx(0) = Bass.BASS_ChannelSetFX(hauptfenster.stream, BASSFXType.BASS_FX_DX8_PARAMEQ, 0)
         Dim p As New BASS_DX8_PARAMEQ

@@ -1,6 +1,6 @@
 Public Class einstellungen
     Private ReadOnly equalizer As New EqualizerClass
-    ''' <summary>The stream that EQ_Int last gave its ten bands.</summary>
+    ''' <summary>The stream that EQ_Init last gave its ten bands.</summary>
     Private equalizerStream As IntPtr
 
     Private Sub einstellungen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -28,12 +28,12 @@ Public Class einstellungen
     End Sub
 
     ''' <summary>
-    ''' Applies the ten band sliders to the playing stream. EQ_Int runs once for each new stream,
+    ''' Applies the ten band sliders to the playing stream. EQ_Init runs once for each new stream,
     ''' before EQ_Load; a second run on the same stream would stack a second set of bands.
     ''' </summary>
     Private Sub Band_Scroll(sender As Object, e As EventArgs) Handles Band0.Scroll, Band1.Scroll, Band2.Scroll, Band3.Scroll, Band4.Scroll, Band5.Scroll, Band6.Scroll, Band7.Scroll, Band8.Scroll, Band9.Scroll
         If equalizerStream <> hauptfenster.stream Then
-            equalizer.EQ_Int()
+            equalizer.EQ_Init()
             equalizerStream = hauptfenster.stream
         End If
         Dim bands = {Band0, Band1, Band2, Band3, Band4, Band5, Band6, Band7, Band8, Band9}
