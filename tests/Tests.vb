@@ -1,4 +1,4 @@
-' Runs the player's jobs through its own forms as My.Application joins them: the application
+' Runs the player through its own forms as My.Application starts them: the application
 ' framework creates the main window, and each test raises events on the real controls. The radio
 ' stand-in runs in this process on the port of http_proxy. Prints "N passed, N failed".
 Imports System.Reflection
@@ -13,7 +13,7 @@ Module Tests
         Dim port = New Uri(Environment.GetEnvironmentVariable("http_proxy")).Port.ToString()
         Dim server As New Threading.Thread(Sub() Radio.Main({port, "Senderliste.txt"})) With {.IsBackground = True}
         server.Start()
-        AddHandler MyProject.Application.Startup, Sub() AddHandler Player.Shown, AddressOf RunJobs
+        AddHandler MyProject.Application.Startup, Sub() AddHandler Player.Shown, AddressOf RunTests
         MyProject.Application.Run({})
         Test("Beenden speichert My.Settings", Sub()
                                                   Dim config = Directory.GetFiles(Environment.GetEnvironmentVariable("HOME"), "user.config", SearchOption.AllDirectories)
@@ -25,7 +25,7 @@ Module Tests
         Return If(failed = 0, 0, 1)
     End Function
 
-    Private Sub RunJobs(sender As Object, e As EventArgs)
+    Private Sub RunTests(sender As Object, e As EventArgs)
         Test("Start: Fenster, Senderlisten, Ziehen, Minimieren, Tray-Doppelklick", AddressOf Start)
         Test("Play, und ein unbekannter Sender", AddressOf Play)
         Test("Stop", AddressOf StopPlaying)
@@ -188,9 +188,9 @@ Module Tests
         Raise(slider, "Scroll")
     End Sub
 
-    Private Sub Test(name As String, job As Action)
+    Private Sub Test(name As String, body As Action)
         Try
-            job()
+            body()
             passed += 1
             Console.WriteLine("ok    " & name)
         Catch ex As Exception
